@@ -10,6 +10,10 @@ Partial Public Class Form1
     Dim PA As Integer
     Dim PB As Integer
     Dim Kzennokori As Integer
+    Dim Anokori As Integer
+    Dim Bnokori As Integer
+    Dim zennokorimae As Integer
+    Dim zennokoriima As Integer
     Dim zero As Integer
     Dim pt0 As Integer
     Dim pt1 As Integer
@@ -25,8 +29,32 @@ Partial Public Class Form1
     Dim pt11 As Integer
     Dim pt12 As Integer
     Dim pt13 As Integer
+    Dim pjump1 As Integer
     Dim Bwin As Integer
     Dim Awin As Integer
+    Dim Cdrw As Integer
+    Dim AB As Integer
+    Dim bl2 As Integer
+    Dim w As Integer
+    Dim sa0 As Integer
+    Dim sa1 As Integer
+    Dim sa2 As Integer
+    Dim sa3 As Integer
+    Dim sa4 As Integer
+    Dim sa5 As Integer
+    Dim sa6 As Integer
+    Dim sa7 As Integer
+    Dim sb0 As Integer
+    Dim sb1 As Integer
+    Dim sb2 As Integer
+    Dim sb3 As Integer
+    Dim sb4 As Integer
+    Dim sb5 As Integer
+    Dim sb6 As Integer
+    Dim sb7 As Integer
+    Dim PTfirst As Integer
+    Dim PTsecd As Integer
+    Dim PTthrd As Integer
 
 
     ''' <summary>

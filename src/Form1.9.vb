@@ -13,7 +13,15 @@ Partial Public Class Form1
     Private u As Integer
     Private sa As Integer
     Private PC As Integer
+    Private PD As Integer
+    Private PE As Integer
+    Private PF As Integer
+    Private PG As Integer
     Private score As Integer
+    Private finalscore As Integer
+    Private midscore As Integer
+    Private maxscore As Integer
+    Private domimaxscore As Integer
     Private zeroBA As Integer
     Private zerocount, zi, zj As Integer
     Private curdir1 As String

@@ -36,11 +36,13 @@ Partial Public Class Form1
     Dim Tg As Integer = 0
     Dim Flag2 As Integer = 1
     Dim Tjb As Integer = 0
+    Dim Tj As Integer = 0
 
 #End Region
 
 #Region "AI用変数"
     Dim flag1 As Integer = 0
+    Dim flag3 As Integer = 0
     ''' <summary>
     ''' These three hold 14 entries, indices 0 to 13, while the five below hold 13, so a shared loop
     ''' index must stop at 12 for them.

@@ -341,23 +341,23 @@ Partial Public Class Form1
         If RadioButton1.Checked Then lvl = 1
     End Sub
 
-    Private Sub RadioButton2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RadioButton2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton2.CheckedChanged
         If RadioButton2.Checked Then lvl = 2
     End Sub
 
-    Private Sub RadioButton3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RadioButton3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton3.CheckedChanged
         If RadioButton3.Checked Then lvl = 3
     End Sub
 
-    Private Sub RadioButton4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RadioButton4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton4.CheckedChanged
         If RadioButton4.Checked Then narabe = 1
     End Sub
 
-    Private Sub RadioButton5_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RadioButton5_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton5.CheckedChanged
         If RadioButton5.Checked Then narabe = 2
     End Sub
 
-    Private Sub MenuItem17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuItem17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem17.Click
         RichTexthelp.Visible = True
         RichTexthelp.Text = " "
         RichTexthelp.Text = "バージョン　0.90" & vbCrLf _
@@ -368,12 +368,12 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub MenuItem18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuItem18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem18.Click
         RichTexthelp.Visible = False
 
     End Sub
 
-    Private Sub MenuItem19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuItem19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem19.Click
         RichTexthelp.Visible = True
         RichTexthelp.Text = " "
         RichTexthelp.Text = "Version　0.90" & vbCrLf _
@@ -382,16 +382,16 @@ Partial Public Class Form1
      & "this product include handshaped contour piece images and crown shaped contour piece images from Corel DRAW 9 which are protected by the copyright laws of the U.S., Canada and elsewhere. Used under license."
     End Sub
 
-    Private Sub MenuItem20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuItem20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem20.Click
         RichTexthelp.Visible = False
 
     End Sub
 
-    Private Sub MenuItem22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuItem22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem22.Click
         RichTexthelp.Visible = False
     End Sub
 
-    Private Sub MenuItem23_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuItem23_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem23.Click
         Dim curdir1, Strin, strAll1, strAll2 As String
         Dim fnum1 As Integer
 
@@ -417,11 +417,11 @@ Partial Public Class Form1
         FileClose(fnum1)
     End Sub
 
-    Private Sub MenuItem24_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuItem24_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem24.Click
         RichTexthelp.Visible = False
     End Sub
 
-    Private Sub MenuItem21_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuItem21_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem21.Click
         Dim curdir1, Strin, strAll1, strAll2 As String
         Dim fnum1 As Integer
 
@@ -447,7 +447,7 @@ Partial Public Class Form1
         FileClose(fnum1)
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         ' lang 2 means English. MenuItem14_Click reapplies these labels by calling this handler.
         lang = 2
         Me.BtnFix1.Text = "Fix"
@@ -466,7 +466,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         ' lang 1 means Japanese.
         lang = 1
         Me.BtnFix1.Text = "確定"
@@ -489,7 +489,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub MenuItem14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuItem14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem14.Click
         Call LastRec()
 
         Select Case lang
@@ -552,7 +552,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub MenuItem27_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuItem27_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem27.Click
         Call MenuItem14_Click(sender, e)
     End Sub
 
@@ -561,7 +561,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub MenuItem28_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuItem28_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem28.Click
         ' Each setting is saved with its own offset: lang 1 or 2 becomes 20 or 21, narabe becomes
         ' 46 or 47, lvl becomes 11 to 13, and Koma gets 25 added. A reader of this file must
         ' subtract the same offsets.
@@ -593,7 +593,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub MenuItem29_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuItem29_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem29.Click
         ' Same file layout as MenuItem28_Click_1; change both together.
         A = 19 + lang
         B = 45 + narabe
@@ -620,11 +620,11 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub MenuQuit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuQuit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuQuit.Click
         Me.Close()
     End Sub
 
-    Private Sub MenuEnd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuEnd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuEnd.Click
         Me.Close()
 
     End Sub

@@ -424,9 +424,10 @@ Partial Public Class Form1
         Dim Akind As Integer = KindA(PieceB)      '取るコマ
         Dim N1 As Integer, N2 As Integer
         Select Case Level
-            ' A Level with no Case leaves N1 and N2 at zero, which makes every penalty below zero.
+            ' Each level has its own weights, from 400 and 30 at level 1 down to 200 and 10 at level 3.
             Case 1
                 N1 = 400 : N2 = 30
+            Case 2
                 N1 = 300 : N2 = 20
             Case 3
                 N1 = 200 : N2 = 10
@@ -554,12 +555,12 @@ Partial Public Class Form1
                             If zero > 1 And ta > 0 Then
                                 karikougeki = 1 : ataidflg = 1 : karisc = 3000 : Pieceaite = PieceAbox(i, n) : Q1 = i : Q2 = n               '敵以外
                             ElseIf zero = 1 And ta > 0 And stpp = 1 Then    '一手目相当なら
-                                ' PieceB Mod 4 * (PieceB Mod 6) is zero only when the id is a
+                                ' (PieceB Mod 4) * (PieceB Mod 6) is zero only when the id is a
                                 ' multiple of 4 or of 6, i.e. one of 0, 4, 6, 8, 12, 16, 18, 20,
                                 ' 24. The last factor is zero only when the ids differ by ±4 or
                                 ' ±6. Example: PieceB 18 and target 12 differ by 6, so the test
                                 ' passes.
-                                If PieceB Mod 4 * (PieceB Mod 6) = 0 And PieceAbox(i, n) Mod 4 * (PieceAbox(i, n) Mod 6) = 0 And ((PieceB - PieceAbox(i, n)) ^ 2 - 16) * ((PieceB - PieceAbox(i, n)) ^ 2 - 36) = 0 Then
+                                If (PieceB Mod 4) * (PieceB Mod 6) = 0 And (PieceAbox(i, n) Mod 4) * (PieceAbox(i, n) Mod 6) = 0 And ((PieceB - PieceAbox(i, n)) ^ 2 - 16) * ((PieceB - PieceAbox(i, n)) ^ 2 - 36) = 0 Then
                                     karikougeki = 1 : ataidflg = 1 : karisc = 3000 : Pieceaite = PieceAbox(i, n) : Q1 = i : Q2 = n
                                 Else
                                     karisc = 0 : karikougeki = 0 : ataidflg = 0 : karisc = 0 : Pieceaite = Pieceaite : Q1 = 50 : Q2 = 50
@@ -582,7 +583,7 @@ Partial Public Class Form1
                                 End If
                                 Pieceaite = PieceAbox(i, n) : Q1 = i : Q2 = n
                             ElseIf zero = 1 And ta > 0 And stpp = 1 Then
-                                If PieceB Mod 4 * (PieceB Mod 6) = 0 And PieceAbox(i, n) Mod 4 * (PieceAbox(i, n) Mod 6) = 0 And ((PieceB - PieceAbox(i, n)) ^ 2 - 16) * ((PieceB - PieceAbox(i, n)) ^ 2 - 36) = 0 Then
+                                If (PieceB Mod 4) * (PieceB Mod 6) = 0 And (PieceAbox(i, n) Mod 4) * (PieceAbox(i, n) Mod 6) = 0 And ((PieceB - PieceAbox(i, n)) ^ 2 - 16) * ((PieceB - PieceAbox(i, n)) ^ 2 - 36) = 0 Then
                                     karikougeki = 1 : ataidflg = 0
                                     karisc = karisc + (ta1 * 2 * (5 - Knokori) * (12 - Kzennokori))
                                     Q1 = i : Q2 = n
@@ -603,7 +604,7 @@ Partial Public Class Form1
                                 karisc = karisc + (ta1 * (5 - Knokori) * (12 - Kzennokori))
                                 Q1 = i : Q2 = n
                             ElseIf zero = 1 And ta > 0 And stpp = 1 Then    '一手目->二手目のコマ取りで取る。２手目取れねえやんけ
-                                If PieceB Mod 4 * (PieceB Mod 6) = 0 And PieceAbox(i, n) Mod 4 * (PieceAbox(i, n) Mod 6) = 0 And ((PieceB - PieceAbox(i, n)) ^ 2 - 16) * ((PieceB - PieceAbox(i, n)) ^ 2 - 36) = 0 Then
+                                If (PieceB Mod 4) * (PieceB Mod 6) = 0 And (PieceAbox(i, n) Mod 4) * (PieceAbox(i, n) Mod 6) = 0 And ((PieceB - PieceAbox(i, n)) ^ 2 - 16) * ((PieceB - PieceAbox(i, n)) ^ 2 - 36) = 0 Then
                                     karikougeki = 1
                                     karisc = karisc + (ta1 * 2 * (5 - Knokori) * (12 - Kzennokori))
                                     Q1 = i : Q2 = n
@@ -717,9 +718,9 @@ Partial Public Class Form1
         If zero > 1 And ta > 0 Then          'ダブル詰み可
             atcflg = 1
         ElseIf zero = 1 And ta > 0 And stpp = 1 Then    'ダブル詰みの場合、一手目はゼロで１手は攻撃制限のために、２手目が不能。
-            ' pieceA Mod 4 * (pieceA Mod 6) = 0 puts pieceA on the same set of ids used in
+            ' (pieceA Mod 4) * (pieceA Mod 6) = 0 puts pieceA on the same set of ids used in
             ' kougekido: 0, 4, 6, 8, 12, 16, 18, 20, 24.
-            If pieceB Mod 4 = 0 Or pieceA Mod 4 * (pieceA Mod 6) = 0 Then         '移動コマＢが機動力を持っているコマか、移動先が飛んで行っているかの判断
+            If pieceB Mod 4 = 0 Or (pieceA Mod 4) * (pieceA Mod 6) = 0 Then         '移動コマＢが機動力を持っているコマか、移動先が飛んで行っているかの判断
                 ' CInt(True) is -1 in VB, and -1 And d gives d, so the middle term is the row
                 ' difference when both squares share a column and 0 otherwise. The test passes for
                 ' an id difference of ±4, a one-row step in the same column, or a one-column step

@@ -499,6 +499,8 @@ Partial Public Class Form1
                     'A先手 B反応 A2手目 B3手目 A4手目 B5手目 A6手目 B7手目 A8手目 B9手目 A10手目
                     ma = (intNextpoint(pt9, 2) - n) * (intNextpoint(pt9, 3) - n) * (intNextpoint(pt9, 4) - n) * (intNextpoint(pt9, 5) - n)
                     mb = (intNextpoint(pt9, 6) - n) * (intNextpoint(pt9, 7) - n) * (intNextpoint(pt9, 8) - n) * (intNextpoint(pt9, 9) - n)
+                    If ma > 100 Then ma = 100
+                    If mb > 100 Then mb = 100
                     If PA = 1 Or PA = 2 Or PA = 3 Then
 
                         If ma * mb = 0 And (KindA(n) = (PA + 1) Mod 3 + 11 Or KindA(n) = 18) And zero > 0 Then
@@ -539,6 +541,8 @@ Partial Public Class Form1
                     If n = pt9 Then Exit Select
                     ma = (intNextpoint(pt10, 2) - n) * (intNextpoint(pt10, 3) - n) * (intNextpoint(pt10, 4) - n) * (intNextpoint(pt10, 5) - n)
                     mb = (intNextpoint(pt10, 6) - n) * (intNextpoint(pt10, 7) - n) * (intNextpoint(pt10, 8) - n) * (intNextpoint(pt10, 9) - n)
+                    If ma > 100 Then ma = 100
+                    If mb > 100 Then mb = 100
                     If ma * mb = 0 And (n - pt9) ^ 2 > 0 And KindA(n) = 0 Then
                         jump(n)
                         pt11 = n
@@ -579,6 +583,8 @@ Partial Public Class Form1
                     'A先手 B反応 A2手目 B3手目 A4手目 B5手目 A6手目 B7手目 A8手目 B9手目 A10手目 B11手目 A12手目
                     ma = (intNextpoint(pt11, 2) - n) * (intNextpoint(pt11, 3) - n) * (intNextpoint(pt11, 4) - n) * (intNextpoint(pt11, 5) - n)
                     mb = (intNextpoint(pt11, 6) - n) * (intNextpoint(pt11, 7) - n) * (intNextpoint(pt11, 8) - n) * (intNextpoint(pt11, 9) - n)
+                    If ma > 100 Then ma = 100
+                    If mb > 100 Then mb = 100
                     If PA = 1 Or PA = 2 Or PA = 3 Then
 
                         If ma * mb = 0 And (KindA(n) = (PA + 1) Mod 3 + 11 Or KindA(n) = 18) And zero > 0 Then
@@ -619,6 +625,8 @@ Partial Public Class Form1
                     If n = pt11 Then Exit Select
                     ma = (intNextpoint(pt12, 2) - n) * (intNextpoint(pt12, 3) - n) * (intNextpoint(pt12, 4) - n) * (intNextpoint(pt12, 5) - n)
                     mb = (intNextpoint(pt12, 6) - n) * (intNextpoint(pt12, 7) - n) * (intNextpoint(pt12, 8) - n) * (intNextpoint(pt12, 9) - n)
+                    If ma > 100 Then ma = 100
+                    If mb > 100 Then mb = 100
                     ' Last jump of the turn. If it wins, st stays at 13. Otherwise st moves to 14,
                     ' which matches no case, so later clicks only run the refresh code after the
                     ' Select.

@@ -1,21 +1,4 @@
 Public Class ComputerTests
-    Private Shared Sub StartGame(f As Object)
-        MouseDown(f, "btnSTART_MouseDown", GetValue(f, "btnSTART"))
-    End Sub
-
-    Private Shared Sub SetBoard(f As Object, ParamArray squareKind() As Integer)
-        Dim kind As Integer() = GetValue(f, "KindA")
-        Array.Clear(kind, 0, kind.Length)
-        For i = 0 To squareKind.Length - 1 Step 2
-            kind(squareKind(i)) = squareKind(i + 1)
-        Next
-        CallMethod(f, "make_Table")
-    End Sub
-
-    Private Shared Sub ClickSquare(f As Object, square As Integer)
-        MouseDown(f, "PicBox0_MouseDown", GetValue(f, "PicBox" & square))
-    End Sub
-
     Private Shared Function Neighbours(f As Object, square As Integer) As Integer()
         Dim table As Integer(,) = GetValue(f, "intNextpoint")
         Return Enumerable.Range(2, table(square, 1)).Select(Function(c) table(square, c)).ToArray()

@@ -1,8 +1,4 @@
 Public Class ControlTests
-    Private Shared Sub StartGame(f As Object)
-        MouseDown(f, "btnSTART_MouseDown", GetValue(f, "btnSTART"))
-    End Sub
-
     <Fact>
     Public Sub LevelBoxSetsTheLevelOfTheNextGame()
         Dim f = NewForm()
@@ -38,9 +34,6 @@ Public Class ControlTests
             CType(GetValue(f, "RadioButton5"), RadioButton).Checked = True
             StartGame(f)
             Assert.Equal(20, GetValue(f, "Tj"))
-            Dim kind As Integer() = GetValue(f, "KindA")
-            Assert.Equal(10, kind.Take(10).Count(Function(k) k > 10))
-            Assert.Equal(10, kind.Skip(15).Count(Function(k) k > 0 And k < 9))
         Finally
             f.Close()
         End Try

@@ -4,7 +4,7 @@ Imports System.Reflection
 ''' Reaches Form1's private handlers, fields and controls through reflection, as the tests need.
 ''' </summary>
 Public Module FormAccess
-    Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
+    Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.IgnoreCase
 
     ''' <summary>Creates and shows a Form1, so that its Load handler runs.</summary>
     Public Function NewForm() As ThreeStepGame.Form1
@@ -40,5 +40,23 @@ Public Module FormAccess
     ''' <summary>Runs a mouse-down handler as a left click on the given control would.</summary>
     Public Sub MouseDown(f As Object, handler As String, sender As Object)
         CallMethod(f, handler, sender, New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))
+    End Sub
+
+    Public Sub StartGame(f As Object)
+        MouseDown(f, "btnSTART_MouseDown", GetValue(f, "btnSTART"))
+    End Sub
+
+    Public Sub ClickSquare(f As Object, square As Integer)
+        MouseDown(f, "PicBox0_MouseDown", GetValue(f, "PicBox" & square))
+    End Sub
+
+    ''' <summary>Empties the board, puts the given kinds on the given squares and rebuilds the piece tables.</summary>
+    Public Sub SetBoard(f As Object, ParamArray squareKind() As Integer)
+        Dim kind As Integer() = GetValue(f, "KindA")
+        Array.Clear(kind, 0, kind.Length)
+        For i = 0 To squareKind.Length - 1 Step 2
+            kind(squareKind(i)) = squareKind(i + 1)
+        Next
+        CallMethod(f, "make_Table")
     End Sub
 End Module

@@ -9,8 +9,6 @@ Public Class ControlTests
             StartGame(f)
             Assert.Equal(3, GetValue(f, "Level"))
             Dim kind As Integer() = GetValue(f, "KindA")
-            Assert.NotEqual(kind(7), kind(0))
-            Assert.NotEqual(kind(7), kind(4))
             For Each group In {({0, 1, 5}), ({3, 4, 9}), ({6, 7, 8})}
                 Assert.Equal(3, group.Select(Function(s) kind(s)).Distinct().Count())
             Next

@@ -238,14 +238,13 @@ Partial Public Class Form1
             MessageBox.Show("MIDI音源を使用できません", "デジタルピアノ", _
             MessageBoxButtons.OK, MessageBoxIcon.Error)
 
-            ' Returning here skips midiOutOpen and the settings below. lang and narabe then keep
-            ' their field value 0, and RichTextBox1 stays visible.
-            Exit Sub
+            ' Without a device midiOutOpen is skipped and hMidiOut stays 0; the settings below
+            ' still apply.
+        Else
+            ' Device ID -1 is the MIDI mapper, and zero flags means no callback. The handle comes back
+            ' through hMidiOut by reference.
+            ret2 = Form1.midiOutOpen(hMidiOut, -1, 0, 0, 0)
         End If
-
-        ' Device ID -1 is the MIDI mapper, and zero flags means no callback. The handle comes back
-        ' through hMidiOut by reference.
-        ret2 = Form1.midiOutOpen(hMidiOut, -1, 0, 0, 0)
         ' 初期設定
         RichTextBox1.Visible = False
         Koma = 0
@@ -284,46 +283,49 @@ Partial Public Class Form1
 
         'ファイルを読み込み専用(OpenMode.Input)で開く
         FileOpen(fnum2, fname2, OpenMode.Input)
+        Try
 
-        ' LineInput throws at end of file. A file shorter than twenty lines therefore fails
-        ' partway, after some fields are already overwritten.
-        Strbuff = LineInput(fnum2)
+            ' LineInput throws at end of file. A file shorter than twenty lines therefore fails
+            ' partway, after some fields are already overwritten.
+            Strbuff = LineInput(fnum2)
 
-        ' Val reads the leading number and gives 0 for non-numeric text. For example, a line "20"
-        ' gives lang 1.
-        lang = Val(Strbuff) - 19
-
-
-        Strbuff = LineInput(fnum2)
-        ' For example, "47" gives narabe 2.
-        narabe = Val(Strbuff) - 45
-
-        Strbuff = LineInput(fnum2)
-        ' For example, "13" gives lvl 3, and Level receives the same value.
-        lvl = Val(Strbuff) - 10
-
-        Level = lvl
-        Strbuff = LineInput(fnum2)
-
-        ' CBool accepts "True", "False" or a number, where 0 is False. Any other text throws.
-        Checksound.Checked = CBool(Strbuff)
-
-        Strbuff = LineInput(fnum2)
-        Koma = Val(Strbuff) - 25
-
-
-        For i = 0 To 14
+            ' Val reads the leading number and gives 0 for non-numeric text. For example, a line "20"
+            ' gives lang 1.
+            lang = Val(Strbuff) - 19
 
 
             Strbuff = LineInput(fnum2)
-            ' Each score is stored with its index added. For example, a line "104" read when i = 4
-            ' gives Sc(4) = 100.
-            Sc(i) = Val(Strbuff) - 1 * i
-        Next
+            ' For example, "47" gives narabe 2.
+            narabe = Val(Strbuff) - 45
+
+            Strbuff = LineInput(fnum2)
+            ' For example, "13" gives lvl 3, and Level receives the same value.
+            lvl = Val(Strbuff) - 10
+
+            Level = lvl
+            Strbuff = LineInput(fnum2)
+
+            ' CBool accepts "True", "False" or a number, where 0 is False. Any other text throws.
+            Checksound.Checked = CBool(Strbuff)
+
+            Strbuff = LineInput(fnum2)
+            Koma = Val(Strbuff) - 25
 
 
-        'ファイルを閉じる（引数は可変の為配列として定義）
-        FileClose(fnum2)
+            For i = 0 To 14
+
+
+                Strbuff = LineInput(fnum2)
+                ' Each score is stored with its index added. For example, a line "104" read when i = 4
+                ' gives Sc(4) = 100.
+                Sc(i) = Val(Strbuff) - 1 * i
+            Next
+
+
+        Finally
+            'ファイルを閉じる（引数は可変の為配列として定義）
+            FileClose(fnum2)
+        End Try
 
 
     End Sub

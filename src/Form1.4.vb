@@ -289,7 +289,9 @@ Partial Public Class Form1
             End Select
         End If
 
-        flag1 = 1
+        ' Placement is armed only with a piece in hand. A click on an empty slot, or while the
+        ' racks are inactive, leaves the next board click to the move.
+        If PictBox1.Image IsNot Nothing Then flag1 = 1
 
         RichTextBox1.Visible = False
     End Sub
@@ -338,7 +340,9 @@ Partial Public Class Form1
     End Sub
 
     Private Sub PicB0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PicB9.Click, PicB8.Click, PicB6.Click, PicB7.Click, PicB4.Click, PicB3.Click, PicB2.Click, PicB1.Click, PicB5.Click, PicB0.Click
-        If flag3 = 1 Then
+        ' Nothing is taken into the hand here, so a piece in hand keeps its kind and an empty hand
+        ' arms no placement.
+        If flag3 = 1 And PictBox1.Image Is Nothing Then
 
             ' The computer's kinds are the player's kinds plus 10: 11, 12, 13 and 18.
             Select Case CInt(sender.Tag)
@@ -348,7 +352,7 @@ Partial Public Class Form1
                 Case 7, 8, 9 : Tg = 13
             End Select
 
-            flag1 = 1
+            If PictBox1.Image IsNot Nothing Then flag1 = 1
 
         End If
 
@@ -672,13 +676,13 @@ Partial Public Class Form1
                     countzennokori(1)
 
                     If Kzennokori < 10 Then
-                        ' The three history tables are filled in one pass, so after this A1, A2
-                        ' and A3 all equal PieceAbox.
+                        ' The three history tables shift back one turn: A3 takes A2, A2 takes
+                        ' A1, and A1 takes PieceAbox.
                         For iroiro = 0 To 3
                             For hkaz = 0 To 2
-                                PieceA1box(iroiro, hkaz) = PieceAbox(iroiro, hkaz)
-                                PieceA2box(iroiro, hkaz) = PieceA1box(iroiro, hkaz)
                                 PieceA3box(iroiro, hkaz) = PieceA2box(iroiro, hkaz)
+                                PieceA2box(iroiro, hkaz) = PieceA1box(iroiro, hkaz)
+                                PieceA1box(iroiro, hkaz) = PieceAbox(iroiro, hkaz)
                             Next
                         Next
                     End If

@@ -476,8 +476,8 @@ Partial Public Class Form1
                             midi_on(12 * 3 + 4)
                             sleep(50)
                             midi_off(12 * 3 + 4)
-                            countzennokori(11)
                         End If
+                        countzennokori(11)
                         If PB = 18 Or Kzennokori = 1 Then
                             Awin = 1
                             Select Case lang

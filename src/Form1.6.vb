@@ -238,6 +238,7 @@ Partial Public Class Form1
                         Case 10
                             Select Case Level
                                 Case 1
+                                    RichTextBox2.Text += vbCrLf + "あなたは前頭三枚目級の実力です。"
                                 Case 2
                                     RichTextBox2.Text += vbCrLf + "あなたは前頭筆頭級の実力です。"
                                 Case 3
@@ -322,6 +323,7 @@ Partial Public Class Form1
                         Case 2
                             Select Case Level
                                 Case 1
+                                    RichTextBox2.Text += vbCrLf + "あなたは十両級の実力です。"
                                 Case 2
                                     RichTextBox2.Text += vbCrLf + "あなたは前頭九枚目級の実力です。 "
                                 Case 3
@@ -437,6 +439,7 @@ Partial Public Class Form1
                         Case 10
                             Select Case Level
                                 Case 1
+                                    RichTextBox2.Text += vbCrLf + "You are " + vbCrLf + "' MAEGASHIRA　3rd'/Rank No. 3 in the finalist "
                                 Case 2
                                     RichTextBox2.Text += vbCrLf + "You are " + vbCrLf + "'Highest MAEGASHIRA'/Rank No. 1 in the finalist "
                                 Case 3
@@ -516,6 +519,7 @@ Partial Public Class Form1
                         Case 2
                             Select Case Level
                                 Case 1
+                                    RichTextBox2.Text += vbCrLf + "You are" + vbCrLf + " 'JYUURYOU'/Preliminary class  "
                                 Case 2
                                     RichTextBox2.Text += vbCrLf + "You are" + vbCrLf + " 'MAEGASHIRA　9th'/Rank No. 9 in the finalist "
                                 Case 3

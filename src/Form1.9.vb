@@ -177,22 +177,21 @@ Partial Public Class Form1
 
     '---隣り合う点に相手がいるか調べる(最初の引数の点の衛星)
     Private Function Satellite_check(ByVal B As Integer, ByVal A As Integer) As Integer
-
+        ' 1 when A is one of B's neighbours, else 50.
+        Dim C As Integer = 50
         For i = 2 To 1 + intNextpoint(B, 1)
-            If intNextpoint(B, j) - A = 0 Then
-                B = 1
-            Else
-                B = 50
+            If intNextpoint(B, i) - A = 0 Then
+                C = 1
             End If
         Next i
-        Return B
+        Return C
 
     End Function
 
     Private Sub Satellite_table(ByVal A As Integer)
 
         For i = 2 To 1 + intNextpoint(A, 1)
-            satellite(i) = intNextpoint(A, j)
+            satellite(i) = intNextpoint(A, i)
         Next i
 
     End Sub
@@ -307,10 +306,10 @@ Partial Public Class Form1
         Dim midOutMsg As Integer
         Dim i As Integer
         Dim res As Integer
-        i = CInt(txtInst.Text)
+        ' Text that is not a whole number from 0 to 127 sends nothing.
+        If Not Integer.TryParse(txtInst.Text, i) OrElse i < 0 OrElse i > 127 Then Exit Sub
 
-        ' Program change on channel 1: status 0xC0, with program i in the second byte. i should be
-        ' 0 to 127, and non-numeric text makes CInt throw.
+        ' Program change on channel 1: status 0xC0, with program i in the second byte.
         midOutMsg = &HC0 + i * &H100   '楽器の設定（グランドピアノ）
         res = midiOutShortMsg(hMidiOut, midOutMsg)
 

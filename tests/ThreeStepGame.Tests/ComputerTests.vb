@@ -81,4 +81,21 @@ Public Class ComputerTests
             f.Close()
         End Try
     End Sub
+
+    <Fact>
+    Public Sub SatelliteHelpersWalkTheNeighbourList()
+        Dim f = NewForm()
+        Try
+            StartGame(f)
+            Dim around = Neighbours(f, 12)
+            For Each square In around
+                Assert.Equal(1, CallMethod(f, "Satellite_check", 12, square))
+            Next
+            Assert.Equal(50, CallMethod(f, "Satellite_check", 12, 0))
+            CallMethod(f, "Satellite_table", 12)
+            Assert.Equal(around, CType(GetValue(f, "satellite"), Integer()).Skip(2).Take(around.Length).ToArray())
+        Finally
+            f.Close()
+        End Try
+    End Sub
 End Class

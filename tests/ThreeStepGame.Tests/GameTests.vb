@@ -61,9 +61,15 @@ Public Class GameTests
             Dim hand = Picture(f, "PictBox1")
             Dim kind As Integer() = GetValue(f, "KindA")
             Dim planned = kind.Take(10).ToArray()
+            ' A click on the computer's rack takes nothing into the hand, so the square after it
+            ' stays empty, and a piece in hand keeps its kind (checked below).
+            CallMethod(f, "PicB0_Click", GetValue(f, "PicB0"), EventArgs.Empty)
+            ClickSquare(f, 15)
+            Assert.Equal(0, kind(15))
             For i = 0 To 9
                 CallMethod(f, "PicA0_Click", GetValue(f, "PicA" & i), EventArgs.Empty)
                 Assert.NotNull(hand.Image)
+                CallMethod(f, "PicB0_Click", GetValue(f, "PicB" & i), EventArgs.Empty)
                 Dim tj = CInt(GetValue(f, "Tj"))
                 ClickSquare(f, 14 - i)
                 If i > 0 Then ClickSquare(f, 14 + i)
@@ -86,6 +92,9 @@ Public Class GameTests
     Public Sub PlayerMoveStepsTakesAndJumpsOnlyWhereTheRulesAllow()
         Dim f = NewForm()
         Try
+            ' A rack click before the start, with nothing in hand, must not turn board clicks into
+            ' placing.
+            CallMethod(f, "PicA0_Click", GetValue(f, "PicA0"), EventArgs.Empty)
             StartGame(f)
             SetBoard(f, 22, 1, 20, 8, 12, 18, 16, 11, 18, 13, 13, 12, 19, 12, 23, 11, 24, 11)
             Dim kind As Integer() = GetValue(f, "KindA")

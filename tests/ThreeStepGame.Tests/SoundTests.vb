@@ -43,6 +43,11 @@ Public Class SoundTests
             CType(GetValue(f, "txtInst"), TextBox).Text = "5"
             Dim changed = MidiMessages(Sub() CType(GetValue(f, "btnInst"), Button).PerformClick())
             Assert.Equal({"0005C0"}, changed)
+            ' Text that is no program number, or one past 127, sends nothing.
+            For Each entry In {"", "128"}
+                CType(GetValue(f, "txtInst"), TextBox).Text = entry
+                Assert.Empty(MidiMessages(Sub() CType(GetValue(f, "btnInst"), Button).PerformClick()))
+            Next
         Finally
             f.Close()
         End Try

@@ -1,10 +1,3 @@
-Imports VB = Microsoft.VisualBasic
-Imports System.Drawing.Drawing2D
-Imports System.Drawing.Printing
-Imports System.Drawing.Imaging
-Imports System.Media
-
-
 Partial Public Class Form1
 	Inherits System.Windows.Forms.Form
 

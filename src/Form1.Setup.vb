@@ -1,6 +1,3 @@
-Imports System.Runtime.InteropServices
-Imports VB = Microsoft.VisualBasic
-Imports Microsoft.VisualBasic.FileIO
 Partial Public Class Form1
 
     Inherits System.Windows.Forms.Form

@@ -12,7 +12,6 @@ Partial Public Class Form1
 
 		Dim a As Integer
 		Dim b As Integer
-		Dim c As Integer
 		Dim d As Integer
 		Dim e As Integer
 		Dim f As Integer
@@ -37,20 +36,7 @@ Partial Public Class Form1
 		Dim aq As Integer
 		Dim ar As Integer
 		Dim os As Integer
-		Dim at As Integer
-		Dim au As Integer
-		Dim av As Integer
-		Dim aw As Integer
-		Dim ax As Integer
-		Dim ay As Integer
-		Dim az As Integer
-		Dim ba As Integer
 		Dim bb As Integer
-		Dim bc As Integer
-		Dim bd As Integer
-		Dim be As Integer
-		Dim bf As Integer
-		Dim bg As Integer
 
 		Dim bk(1) As Integer
 		Dim bl(1) As Integer
@@ -66,8 +52,6 @@ Partial Public Class Form1
 		Bwin = 0
 
 		stpp = 0
-		Dim kntflg As Integer
-		kntflg = 0
 
 		karimaxscore = 0
 
@@ -76,13 +60,10 @@ Partial Public Class Form1
 		' decide.
 		Select Case Level
 			Case 1
-				c = 2000
 				os = 50
 			Case 2
-				c = 3000
 				os = 40
 			Case 3
-				c = 4000
 				os = 30
 		End Select
 
@@ -136,7 +117,6 @@ Partial Public Class Form1
 						PA = KindA(PieceBbox(ai, aj))
 
 						Stp(0) = PieceBbox(ai, aj)
-						at = Stp(0)
 						TextBox4.Text = "◆◆◆◆◆◆◆◆◆ai=" & ai & "  aj=" & aj & "◆◆◆◆◆◆◆◆stp(0)=" & Stp(0) & "◆◆"
 						' iniscore is the danger score of the piece where it starts. Every
 						' candidate subtracts it, so a plan is rated by how much it changes that
@@ -212,7 +192,6 @@ Partial Public Class Form1
 												' When both ptB1 and ptB2 are usable the later
 												' assignment wins, so Stp(1) ends up as ptB2.
 												Stp(2) = PieceAbox(bi, bj)
-												az = Stp(2)
 												KindA(PieceBbox(ai, aj)) = PA
 												x = 30000
 												If ptB1 < 50 Then
@@ -227,7 +206,6 @@ Partial Public Class Form1
 														Stp(1) = Stp(1)
 													End If
 												End If
-												au = Stp(1)
 
 												zi = 2
 												' intNextpoint(p, 1) is read as the number of
@@ -242,7 +220,6 @@ Partial Public Class Form1
 														If KindA(ad) = 0 Then
 															If ad <> Stp(1) Then
 																Stp(3) = ad
-																ba = Stp(3)
 															End If
 															If Stp(3) < 50 Then
 																' A chain that takes the player's king (kind 8) and
@@ -275,7 +252,6 @@ Partial Public Class Form1
 													KindA(Stp(0)) = 0
 													PieceBbox(ai, aj) = PieceAbox(bi, bj)
 													Stp(2) = PieceAbox(bi, bj)
-													az = Stp(2)
 													KindA(PieceBbox(ai, aj)) = PA
 													' Marking the taken piece as 50 keeps the deeper
 													' loops from choosing it as a target again and
@@ -300,7 +276,6 @@ Partial Public Class Form1
 															If bk(a) < 50 Then
 																If KindA(bk(a)) = 0 Then
 																	Stp(1) = bk(a)
-																	au = Stp(1)
 																	For ci = 0 To 3 'コンピュータの2手目 ci <- プレーヤーの2手目
 																		For cj = 0 To 2
 																			' Only slots from 3 up are cleared, so the path
@@ -415,7 +390,6 @@ Partial Public Class Form1
 																										If bl(b) < 50 Then
 																											If KindA(bl(b)) = 0 And bl(b) <> Stp(1) Then
 																												Stp(3) = bl(b)
-																												ba = Stp(3)
 
 																												For di = 0 To 3 'コンピュータの3手目 di <- プレーヤーの3手目
 																													For dj = 0 To 2
@@ -506,7 +480,6 @@ Partial Public Class Form1
 																																			KindA(Stp(4)) = 0
 																																			PieceBbox(ai, aj) = PieceAbox(di, dj)
 																																			Stp(6) = PieceAbox(di, dj)
-																																			bd = Stp(6)
 																																			KindA(PieceBbox(ai, aj)) = PA
 																																			PieceAbox(di, dj) = 50
 																																			countnokori(PD)
@@ -518,7 +491,6 @@ Partial Public Class Form1
 																																					If bm(d) < 50 Then
 																																						If KindA(bm(d)) = 0 And bm(d) <> Stp(3) Then
 																																							Stp(5) = bm(d)
-																																							bc = Stp(5)
 
 																																							For ei = 0 To 3 'コンピュータの4手目 ei <- プレーヤーの4手目
 																																								For ej = 0 To 2
@@ -612,7 +584,6 @@ Partial Public Class Form1
 																																															PE = KindA(PieceAbox(ei, ej))
 																																															PieceBbox(ai, aj) = PieceAbox(ei, ej)
 																																															Stp(8) = PieceAbox(ei, ej)
-																																															bf = Stp(8)
 																																															KindA(PieceBbox(ai, aj)) = PA
 																																															PieceAbox(ei, ej) = 50
 
@@ -624,7 +595,6 @@ Partial Public Class Form1
 																																																	If bn(e) < 50 Then
 																																																		If KindA(bn(e)) = 0 And bn(e) <> Stp(5) Then
 																																																			Stp(7) = bn(e)
-																																																			be = Stp(7)
 																																																			For fi = 0 To 3 'コンピュータの5手目 fi <- プレーヤーの5手目
 																																																				For fj = 0 To 2
 																																																					For yi = 9 To 13
@@ -672,7 +642,6 @@ Partial Public Class Form1
 																																																										KindA(Stp(8)) = 0
 																																																										PieceBbox(ai, aj) = PieceAbox(fi, fj)
 																																																										Stp(10) = PieceAbox(fi, fj)
-																																																										av = Stp(10)
 																																																										KindA(PieceBbox(ai, aj)) = PA
 																																																										PieceAbox(fi, fj) = 50
 																																																										If ptB1 < 50 Then
@@ -730,7 +699,6 @@ Partial Public Class Form1
 																																																													If bo(f) < 50 Then
 																																																														If KindA(bo(f)) = 0 And bo(f) <> Stp(7) Then
 																																																															Stp(9) = bo(f)
-																																																															bg = Stp(9)
 																																																															For gi = 0 To 3 'コンピュータの6手目 gi <- プレーヤーの6手目
 																																																																For gj = 0 To 2
 																																																																	For yi = 11 To 13
@@ -826,7 +794,6 @@ Partial Public Class Form1
 																																																																							PieceBbox(ai, aj) = PieceAbox(gi, gj)
 
 																																																																							Stp(12) = PieceAbox(gi, gj)
-																																																																							ax = Stp(12)
 																																																																							PG = KindA(PieceAbox(gi, gj))
 																																																																							KindA(PieceBbox(ai, aj)) = PA
 																																																																							PieceAbox(gi, gj) = 50
@@ -858,7 +825,6 @@ Partial Public Class Form1
 																																																																										If KindA(bp(g)) = 0 Then
 																																																																											If bp(g) <> Stp(9) Then
 																																																																												Stp(11) = bp(g)
-																																																																												aw = Stp(11)
 																																																																												zi = 2
 																																																																												While zi <= 1 + intNextpoint(Stp(12), 1)
 																																																																													midscore = 0
@@ -901,7 +867,6 @@ Partial Public Class Form1
 																																																																																midscore = x + y + z + aa + ab + ac + kenseiten + finalscore - iniscore
 																																																																																If midscore > maxscore Then
 																																																																																	Stp(13) = ad
-																																																																																	ay = Stp(13)
 
 																																																																																	maxscore = midscore
 
@@ -1415,7 +1380,6 @@ Partial Public Class Form1
 																							End If
 																						End If
 																						pt0 = Stp(0)
-																						au = Stp(1)
 																						pt2 = Stp(2)
 																						pjump1 = ad
 
@@ -1632,9 +1596,7 @@ Partial Public Class Form1
 			sb1 = 0
 		End If
 		w = 800
-		Dim qq As Integer
 
-		qq = 50
 		st = 0
 
 		' This first step is not gated on the result flags. When s = 0 has just declared the

@@ -180,8 +180,6 @@ Partial Public Class Form1
 
 
             Dim l As Integer
-            Dim k As Integer
-            k = 10
             l = 10
 
 
@@ -453,8 +451,6 @@ Partial Public Class Form1
 
             flag1 = 0
             KindA(n) = Tg
-        Else
-            Tj = Tj
         End If
 
     End Sub
@@ -549,9 +545,6 @@ Partial Public Class Form1
                 KindC(i) = KindA(i)
             Next i
 
-            Dim point(9) As Integer
-
-            Dim Compo(9) As Integer
             ' The computer drops two pieces right after the player's 1st, 3rd, 5th, 7th and 9th
             ' placement (Tj 1, 5, 9, 13, 17), filling cells 0 to 9. Each drop adds 2 to Tj, so Tj
             ' ends at 19 and the move phase begins.

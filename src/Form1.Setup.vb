@@ -361,8 +361,6 @@ Partial Public Class Form1
         r(2) = 18
         For i = 0 To 9
             KindA(i) = r(i)
-            Dim dm As Integer
-            dm = KindA(i)
         Next i
 
         ' 50 marks an empty entry. It lies above every slot index 0..9, so it cannot match a

@@ -74,8 +74,6 @@ Partial Public Class Form1
     ''' more than one empty neighbour, it fills Stp(1) to Stp(3) and sets score to 2000.
     ''' </summary>
     Private Sub check_Acrown(ByVal PB As Integer)
-        Dim E As Boolean
-        E = (PB = 50 Or PieceAbox(0, 0) = 50)
 
         Call chkTonari(PB, PieceAbox(0, 0))
         ' ptB1 is preferred; ptB2 is tried only when ptB1 is absent.

@@ -4,11 +4,6 @@ Partial Public Class Form1
 #Region " Windows Form Designer generated code "
 
 
-    ''' <summary>
-    ''' Friend lets other code in the same assembly reach these controls. WithEvents is what lets
-    ''' methods attach to their events with a Handles clause. Assigning a new control to one of
-    ''' these fields moves those handlers onto the new control.
-    ''' </summary>
     Friend WithEvents PictBB4 As System.Windows.Forms.PictureBox
     Friend WithEvents PictBB1 As System.Windows.Forms.PictureBox
     Friend WithEvents PictAA10 As System.Windows.Forms.PictureBox
@@ -18,11 +13,6 @@ Partial Public Class Form1
     Friend WithEvents PictAA1 As System.Windows.Forms.PictureBox
     Friend WithEvents PicA0 As System.Windows.Forms.PictureBox
     Friend WithEvents PicB0 As System.Windows.Forms.PictureBox
-    ''' <summary>
-    ''' The PicBackW fields cover every number from 0 through 24, twenty-five in all, though they
-    ''' are declared out of numeric order. Any code that builds one of these names from a number
-    ''' must stay within that range.
-    ''' </summary>
     Friend WithEvents PicBackW0 As System.Windows.Forms.PictureBox
     Friend WithEvents PicBackW4 As System.Windows.Forms.PictureBox
     Friend WithEvents PicBackW24 As System.Windows.Forms.PictureBox
@@ -48,10 +38,6 @@ Partial Public Class Form1
     Friend WithEvents PicBackW16 As System.Windows.Forms.PictureBox
     Friend WithEvents PicBackW17 As System.Windows.Forms.PictureBox
     Friend WithEvents PicBackW18 As System.Windows.Forms.PictureBox
-    ''' <summary>
-    ''' The PicBackG fields cover the same 0 through 24 range as the PicBackW fields, with one field
-    ''' per number.
-    ''' </summary>
     Friend WithEvents PicBackG18 As System.Windows.Forms.PictureBox
     Friend WithEvents PicBackG17 As System.Windows.Forms.PictureBox
     Friend WithEvents PicBackG16 As System.Windows.Forms.PictureBox
@@ -80,24 +66,13 @@ Partial Public Class Form1
     Friend WithEvents ListBox1 As System.Windows.Forms.ListBox
     Friend WithEvents Button1 As System.Windows.Forms.Button
     Friend WithEvents BtnFix2 As System.Windows.Forms.Button
-    ''' <summary>
-    ''' A Windows Forms timer raises Tick on the UI thread, so its handlers can touch these controls
-    ''' directly, but a long-running handler stalls the window.
-    ''' </summary>
     Friend WithEvents Timer4 As System.Windows.Forms.Timer
-    ''' <summary>
-    ''' WLpboxA runs from 1 through 15 with no gaps. WLpboxA6 is declared further down, after WCbox.
-    ''' </summary>
     Friend WithEvents WLpboxA1 As System.Windows.Forms.PictureBox
     Friend WithEvents WLpboxA2 As System.Windows.Forms.PictureBox
     Friend WithEvents WLpboxA4 As System.Windows.Forms.PictureBox
     Friend WithEvents WLpboxA3 As System.Windows.Forms.PictureBox
     Friend WithEvents WLpboxA8 As System.Windows.Forms.PictureBox
     Friend WithEvents WLpboxA7 As System.Windows.Forms.PictureBox
-    ''' <summary>
-    ''' Visual Basic names ignore case, so this lowercase spelling is the same identifier as
-    ''' WLpboxA5. No second field may use that name in any casing.
-    ''' </summary>
     Friend WithEvents wlpboxA5 As System.Windows.Forms.PictureBox
     Friend WithEvents WLpboxA15 As System.Windows.Forms.PictureBox
     Friend WithEvents WLpboxA14 As System.Windows.Forms.PictureBox
@@ -106,9 +81,6 @@ Partial Public Class Form1
     Friend WithEvents WLpboxA10 As System.Windows.Forms.PictureBox
     Friend WithEvents WLpboxA11 As System.Windows.Forms.PictureBox
     Friend WithEvents WLpboxA9 As System.Windows.Forms.PictureBox
-    ''' <summary>
-    ''' WLpboxB also runs from 1 through 15 with no gaps, mirroring the A set.
-    ''' </summary>
     Friend WithEvents WLpboxB15 As System.Windows.Forms.PictureBox
     Friend WithEvents WLpboxB14 As System.Windows.Forms.PictureBox
     Friend WithEvents WLpboxB13 As System.Windows.Forms.PictureBox

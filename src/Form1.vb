@@ -4,28 +4,15 @@ Partial Public Class Form1
 #Region "テレポート用変数定義"
 
 #Region "置ける盤-白"
-    ''' <summary>
-    ''' VB array bounds are inclusive, so 24 gives 25 boxes, indices 0 to 24, one per cell of the
-    ''' five-by-five board.
-    ''' </summary>
     Dim PBox(24) As PictureBox
-    ''' <summary>
-    ''' Bound 9 gives ten boxes, indices 0 to 9.
-    ''' </summary>
     Dim PABox(9) As PictureBox
     Dim PBBox(9) As PictureBox
-    ''' <summary>
-    ''' A 5 by 5 grid, both indices 0 to 4, 25 boxes in all.
-    ''' </summary>
     Dim PBox2(4, 4) As PictureBox
     Dim PBw(24) As PictureBox
     Dim PBg(24) As PictureBox
 #End Region
 
 #Region "４×４盤用変数"
-    ''' <summary>
-    ''' Bound 15 gives 16 boxes, a 4 by 4 grid flattened to indices 0 to 15.
-    ''' </summary>
     Dim WLpbxA(15) As PictureBox
     Dim WLpbxB(15) As PictureBox
 #End Region
@@ -65,9 +52,6 @@ Partial Public Class Form1
     ''' .NET Framework can repeat the same sequence.
     ''' </summary>
     Dim rnd As New Random()
-    ''' <summary>
-    ''' 25 by 25 by 25, so 15625 integers, each index 0 to 24.
-    ''' </summary>
     Dim pos(24, 24, 24) As Integer
     Dim PieceAbox(3, 2) As Integer
     Dim PieceBbox(3, 2) As Integer
@@ -77,18 +61,12 @@ Partial Public Class Form1
     Dim PieceA2box(3, 2) As Integer
     Dim PieceA3box(3, 2) As Integer
     Dim TMR As Integer = 0
-    ''' <summary>
-    ''' 25 rows of 10 entries, 250 in all.
-    ''' </summary>
     Dim intNextpoint(24, 9) As Integer
     Dim intComppoint(24, 9) As Integer
 
 
 #End Region
 
-    ''' <summary>
-    ''' The WithEvents fields stay Nothing until InitializeComponent runs.
-    ''' </summary>
     Public Sub New()
         InitializeComponent()
     End Sub
@@ -102,9 +80,6 @@ Partial Public Class Form1
         MyBase.Dispose(disposing)
     End Sub
 
-    ''' <summary>
-    ''' Assigning a new control to a WithEvents field moves its Handles bindings to that control.
-    ''' </summary>
     Friend WithEvents PicBox0 As System.Windows.Forms.PictureBox
     Friend WithEvents PicBox1 As System.Windows.Forms.PictureBox
     Friend WithEvents PicBox2 As System.Windows.Forms.PictureBox

@@ -37,8 +37,8 @@ Partial Public Class Form1
     Private curdir22 As String
 
     ''' <summary>
-    ''' Links the designer controls into arrays, then stops early if no MIDI output device is
-    ''' reported.
+    ''' Links the designer controls into arrays, opens the MIDI output when a device is reported,
+    ''' then sets the start values.
     ''' </summary>
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 

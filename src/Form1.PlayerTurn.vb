@@ -350,8 +350,6 @@ Partial Public Class Form1
                 Case 7, 8, 9 : Tg = 13
             End Select
 
-            If PictBox1.Image IsNot Nothing Then flag1 = 1
-
         End If
 
     End Sub
